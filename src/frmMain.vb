@@ -204,8 +204,8 @@ Friend Class frmMain
                             Application.DoEvents()
                             If InStr(dqstartSelect, dwgCheck, "=") <> 0 Then
                                 dquoteStartSelect = InStr(dqstartSelect, dwgCheck, "=")
-                                If Mid$(dwgCheck, dquoteStartSelect + 1, 1) = Chr$(34) Then
-                                    dquoteEndSelect = InStr(dquoteStartSelect + 2, dwgCheck, Chr$(34))
+                                If Mid$(dwgCheck, dquoteStartSelect + 1, 1) = Chr(34) Then
+                                    dquoteEndSelect = InStr(dquoteStartSelect + 2, dwgCheck, Chr(34))
                                 Else
                                     dquoteEndSelect = InStr(dquoteStartSelect + 2, dwgCheck, " ")
                                 End If

@@ -17,7 +17,7 @@ Module modErrors
 
 	''' <summary>
 	''' Rebuilds the code from whatever the text boxes on modRes.Activation hold at the time of the
-	''' call and leaves the decision entirely to modRes.IsValidRegistration.
+	''' call and leaves the decision entirely to the check in modRes that RegUser also calls.
 	''' </summary>
 	Public Function CheckRegistration() As Boolean
 		' **************************************************************************
@@ -36,7 +36,7 @@ Module modErrors
 		' Segments are joined with hyphens, so AB12, CD34, EF56 and GH78 give
 		' "AB12-CD34-EF56-GH78"; empty boxes still produce the hyphens, giving "---".
 		CRegCode = modRes.Activation.txtSet1.Text & "-" & modRes.Activation.txtSet2.Text & "-" & modRes.Activation.txtSet3.Text & "-" & modRes.Activation.txtSet4.Text
-		If modRes.IsValidRegistration(CName, CRegCode) Then
+		If modRes.ÿÿÿ(CName, CRegCode) Then
 			CheckRegistration = True
 		Else
 			CheckRegistration = False
