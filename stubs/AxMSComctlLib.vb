@@ -42,12 +42,8 @@ Namespace AxMSComctlLib
         End Sub
 
         Public Function Add(Optional ByVal Index As Object = Nothing, Optional ByVal Key As Object = Nothing, Optional ByVal Text As Object = Nothing) As ListItem
-            Dim Item As ListViewItem = Owner.Items.Add(CStr(Key), CStr(Text), -1)
-            If Index IsNot Nothing Then
-                Owner.Items.Remove(Item)
-                Owner.Items.Insert(CInt(Index) - 1, Item)
-            End If
-            Return New ListItem(Item)
+            ' Index is one-based; without it the row goes last.
+            Return New ListItem(Owner.Items.Insert(If(Index Is Nothing, Owner.Items.Count, CInt(Index) - 1), CStr(Key), CStr(Text), -1))
         End Function
     End Class
 
