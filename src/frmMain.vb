@@ -713,7 +713,7 @@ ErrorHandler:
     ''' final selection is the search text.
     ''' </summary>
     Private Sub txtOriginal_SelChange1(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOriginal.SelChange
-        If Len(txtNew.Text) > 5 Then
+        If Len(txtNew.Text) > 5 And ProcessingColourCoding = False Then
             If MsgBox("Do you really want to change your selection? If you have already modified your selection, you will lose this work. Choose 'Yes' to change your selection or 'No' to keep your existing selection.", MsgBoxStyle.YesNo, "Confirm Change") = MsgBoxResult.No Then
             Else
                 If ProcessingColourCoding = True Then

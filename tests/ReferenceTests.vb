@@ -68,6 +68,12 @@ Public Class ReferenceTests
                                                                                    Main.txtOriginal.SelLength = 5
                                                                                End Sub))
             Assert.Equal("<i>Earth</i>", Main.txtNew.Text)
+            ' Back and Next colour the reference again; that asks nothing and keeps the edit.
+            Assert.Empty(Answering("No", Sub()
+                                             Main.cmdBack.PerformClick()
+                                             Main.cmdNext.PerformClick()
+                                         End Sub))
+            Assert.Equal("<i>Earth</i>", Main.txtNew.Text)
             Assert.Equal({"Confirm Change"}, Answering("Yes", Sub()
                                                                   Main.txtOriginal.SelStart = Page.IndexOf("World")
                                                                   Main.txtOriginal.SelLength = 5
