@@ -151,7 +151,7 @@ ErrOccurred:
 
 		' Activate the general file error procedure.
 		GeneralFileError(Err.Number)
-		ReturnedFileReference.Enabled = True
+		If Not ReturnedFileReference Is Nothing Then ReturnedFileReference.Enabled = True
 	End Sub
 
 	''' <summary>

@@ -61,6 +61,20 @@ Public Class ApplyTests
     End Sub
 
     <Fact>
+    Public Sub AFileThatCannotBeSavedGivesItsMessageAndIsStillReported()
+        FreshSettings()
+        Dim Site As String = NewSite("index.htm", Before)
+        Using Main As frmMain = StartProgram()
+            ' Another program holds the file open for reading only.
+            Using Held As New FileStream(Path.Combine(Site, "index.htm"), FileMode.Open, FileAccess.Read, FileShare.Read)
+                Assert.Equal({"Internal Disk Error!"}, Apply(Main, Site))
+            End Using
+            Assert.Equal(1, Main.lstReport.Items.Count)
+            Assert.Equal("File modification complete.", Main.lblCompleting.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AReferenceFileThatIsGoneGivesItsMessage()
         FreshSettings()
         Dim Site As String = NewSite("index.htm", Before)
