@@ -160,7 +160,7 @@ Friend Class frmMain
                         ' short. It then ends at the next carriage return if one lies in the span,
                         ' otherwise at the next space.
                         If InStr(2, Mid$(txtOriginal.Text, dwgTagStart + 1, dwgTagEnd - dwgTagStart), "<") >= 1 Then
-                            If InStr(1, Mid$(txtOriginal.Text, dwgTagStart, dwgTagEnd - dwgTagStart), vbCr) > 0 Then
+                            If InStr(1, Mid$(txtOriginal.Text, dwgTagStart + 1, dwgTagEnd - dwgTagStart), vbCr) > 0 Then
                                 dwgTagEnd = InStr(dwgConstStartpos + 1, txtOriginal.Text, vbCr)
                             Else
                                 dwgTagEnd = InStr(dwgConstStartpos + 1, txtOriginal.Text, " ")
@@ -388,7 +388,7 @@ Friend Class frmMain
 		Dim dwgFileNameWithoutPath As String
 		
         dwgFileNameWithoutPath = StripFileNamePath(RequestedFileName)
-        dwgTempReturnPointThingy = CShort(InStr(1, RequestedFileName, dwgFileNameWithoutPath) - 1)
+        dwgTempReturnPointThingy = CShort(InStrRev(RequestedFileName, dwgFileNameWithoutPath) - 1)
 		ReturnPathFromFile = Mid$(RequestedFileName, 1, dwgTempReturnPointThingy)
     End Function
 

@@ -111,6 +111,8 @@ ErrOccurred:
 
 		' Activate the general file error procedure.
 		GeneralFileError(Err.Number)
+		' A stream opened before the failure is closed too.
+		If Not ReadFromFile Is Nothing Then ReadFromFile.Close()
 
 	End Function
 
