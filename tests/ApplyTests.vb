@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 9: the edit written into every listed file where the selection occurs exactly once.
+''' The edit written into every listed file where the selection occurs exactly once.
 ''' </summary>
 Public Class ApplyTests
     Private Const Before As String = "<p>Hello <b>World</b></p>"

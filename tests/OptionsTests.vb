@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 10, 12 and 13: Options, help and support.
+''' Options, help and support.
 ''' </summary>
 Public Class OptionsTests
     ''' <summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 7 and 8: the reference file coloured, and the selection copied for editing.
+''' The reference file coloured, and the selection copied for editing.
 ''' </summary>
 Public Class ReferenceTests
     Private Const Page As String = "<html>" & vbCrLf & "<!-- nav -->" & vbCrLf & "<body bgcolor=""white"">" & vbCrLf & "<p>Hello <b>World</b></p>" & vbCrLf & "<% Response.Write(""hi"") %>" & vbCrLf & "</body>" & vbCrLf

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 1 to 3: the start, the trial count and the registration dialog.
+''' The start, the trial count and the registration dialog.
 ''' </summary>
 Public Class TrialTests
     <Fact>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 4 to 6 and 11: the panels, the file lists, the reference list and the last folder.
+''' The panels, the file lists, the reference list and the last folder.
 ''' </summary>
 Public Class WizardTests
     <Fact>
