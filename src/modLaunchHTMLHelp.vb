@@ -24,8 +24,8 @@ Module modLaunchHTMLHelp
 	''' The codes jump from 6 to 14 here, and the values between are not declared in this module.
 	''' </summary>
 	Public Const HH_DISPLAY_TEXT_POPUP As Short = &HEs
-	Public Const HH_HELP_CONTENT As Short = &HFs
-	Public Const HH_TP_HELP_CONEXTMENU As Short = &H10s
+	Public Const HH_HELP_CONTEXT As Short = &HFs
+	Public Const HH_TP_HELP_CONTEXTMENU As Short = &H10s
 	Public Const HH_TP_HELP_WM_HELP As Short = &H11s
 
 	' Definition of the API version of the HtmlHelp function.
