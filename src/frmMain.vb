@@ -472,32 +472,25 @@ Friend Class frmMain
     End Sub
     ''' <summary>
     ''' The help file is looked for beside the executable. Panels 1, 2, 3 and 5 open their own topic
-    ''' with command 0. Every other panel opens the file itself with command 1.
+    ''' with HH_DISPLAY_TOPIC. Every other panel opens the file itself with HH_DISPLAY_TOC.
     ''' </summary>
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
-        Dim lpNullPtr As Integer
-        Dim dwgHtmlHelpVar As Integer
         Dim strFile As String
         If CurWizardPanel = 1 Then
-            lpNullPtr = Me.Handle.ToInt32
             strFile = ReturnPathFromFile(System.Reflection.Assembly.GetExecutingAssembly.Location) & "CSE Help.chm::/topics/using/Using_Step1.htm"
-            dwgHtmlHelpVar = HtmlHelp(lpNullPtr, strFile, 0, 0)
+            HtmlHelp(Me.Handle.ToInt32, strFile, HH_DISPLAY_TOPIC, 0)
         ElseIf CurWizardPanel = 2 Then
-            lpNullPtr = Me.Handle.ToInt32
             strFile = ReturnPathFromFile(System.Reflection.Assembly.GetExecutingAssembly.Location) & "CSE Help.chm::/topics/using/Using_Step2.htm"
-            dwgHtmlHelpVar = HtmlHelp(lpNullPtr, strFile, 0, 0)
+            HtmlHelp(Me.Handle.ToInt32, strFile, HH_DISPLAY_TOPIC, 0)
         ElseIf CurWizardPanel = 3 Then
-            lpNullPtr = Me.Handle.ToInt32
             strFile = ReturnPathFromFile(System.Reflection.Assembly.GetExecutingAssembly.Location) & "CSE Help.chm::/topics/using/Using_Step3.htm"
-            dwgHtmlHelpVar = HtmlHelp(lpNullPtr, strFile, 0, 0)
+            HtmlHelp(Me.Handle.ToInt32, strFile, HH_DISPLAY_TOPIC, 0)
         ElseIf CurWizardPanel = 5 Then
-            lpNullPtr = Me.Handle.ToInt32
             strFile = ReturnPathFromFile(System.Reflection.Assembly.GetExecutingAssembly.Location) & "CSE Help.chm::/topics/using/Using_Step4.htm"
-            dwgHtmlHelpVar = HtmlHelp(lpNullPtr, strFile, 0, 0)
+            HtmlHelp(Me.Handle.ToInt32, strFile, HH_DISPLAY_TOPIC, 0)
         Else
-            lpNullPtr = Me.Handle.ToInt32
             strFile = ReturnPathFromFile(System.Reflection.Assembly.GetExecutingAssembly.Location) & "CSE Help.chm"
-            dwgHtmlHelpVar = HtmlHelp(lpNullPtr, strFile, 1, 0)
+            HtmlHelp(Me.Handle.ToInt32, strFile, HH_DISPLAY_TOC, 0)
         End If
     End Sub
     ''' <summary>
@@ -645,9 +638,7 @@ ErrorHandler:
     Private Sub frmMain_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim dwgColourURL As Object
         Dim RegLoc As String
-        Dim lpNullPtr As Integer
         Dim strFile As String
-        Dim dwgHtmlHelpVar As Integer
 
         ' When RegUser fails, the install date code is stored once and the form stays hidden while
         ' Activation is shown. Answering No there ends the process.
@@ -701,9 +692,8 @@ ErrorHandler:
         ' the first run.
         If LCase(GetSetting("ChangeSite2", "Settings", "FirstHelp", "false")) = "false" Then
             SaveSetting("ChangeSite2", "Settings", "FirstHelp", "true")
-            lpNullPtr = Me.Handle.ToInt32
             strFile = ReturnPathFromFile(System.Reflection.Assembly.GetExecutingAssembly.Location) & "CSE Help.chm::/topics/Index.htm"
-            dwgHtmlHelpVar = HtmlHelp(lpNullPtr, strFile, 0, 0)
+            HtmlHelp(Me.Handle.ToInt32, strFile, HH_DISPLAY_TOPIC, 0)
         End If
     End Sub
     ''' <summary>
