@@ -596,7 +596,7 @@ Friend Class frmMain
 ErrorHandler:
         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
         If Err().Number = 68 Then
-            dwgTemp = MsgBox(dirDirectory.Path & " is not accessible." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "The device is not ready.", MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Device not Ready")
+            dwgTemp = MsgBox(dirDirectory.Path & " is not accessible." & vbCrLf & vbCrLf & "The device is not ready.", MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Device not Ready")
             If dwgTemp = vbRetry Then
                 Resume
             Else
@@ -621,7 +621,7 @@ ErrorHandler:
 ErrorHandler:
         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
         If Err().Number = 68 Then
-            dwgTemp = MsgBox(drvDrive.Drive & " is not accessible." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "The device is not ready.", MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Device not Ready")
+            dwgTemp = MsgBox(drvDrive.Drive & " is not accessible." & vbCrLf & vbCrLf & "The device is not ready.", MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Device not Ready")
             If dwgTemp = vbRetry Then
                 Resume
             Else

@@ -77,8 +77,8 @@ Friend Class frmOptions
 		SaveSetting("ChangeSite2", "Settings", "FilterPattern", txtFilteringPattern.Text)
 		frmMain.DefInstance.filSiteFiles.Pattern = txtFilteringPattern.Text
 		
-		' CheckState 1 is Checked, so an Indeterminate box counts as off.
-		If chkUseColourCode.CheckState = 1 Then
+		' An Indeterminate box counts as off.
+		If chkUseColourCode.CheckState = System.Windows.Forms.CheckState.Checked Then
 			frmMain.DefInstance.ClrSyntaxHTML = True
 			SaveSetting("ChangeSite2", "Settings", "ColourCodeSyntax", "1")
 		Else
@@ -109,9 +109,9 @@ Friend Class frmOptions
         ' Unlike the other checkboxes, colour coding starts unchecked when no value has been
         ' saved.
         If GetSetting("ChangeSite2", "Settings", "ColourCodeSyntax", "") = "1" Then
-            chkUseColourCode.CheckState = 1
+            chkUseColourCode.CheckState = System.Windows.Forms.CheckState.Checked
         Else
-            chkUseColourCode.CheckState = 0
+            chkUseColourCode.CheckState = System.Windows.Forms.CheckState.Unchecked
         End If
 	End Sub
 End Class
