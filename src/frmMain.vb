@@ -171,7 +171,7 @@ Friend Class frmMain
                         If dwgTagEnd > Len(txtOriginal.Text) Then Exit While
                         txtOriginal.SelStart = dwgTagStart
                         txtOriginal.SelLength = dwgTagEnd - dwgTagStart
-                        txtOriginal.SelColor = CInt(DefInstance.ClrSyntaxTag)
+                        txtOriginal.SelColor = DefInstance.ClrSyntaxTag
                         txtOriginal.SelBold = True
                         dwgCheck = txtOriginal.SelText
                         ' The next search starts just after this tag's ">", so every tag is
@@ -185,7 +185,7 @@ Friend Class frmMain
                             txtOriginal.SelStart = dwgTagStart + InStr(1, dwgCheck, " ")
                             txtOriginal.SelLength = dwgTagEnd - dwgTagStart - InStr(1, dwgCheck, " ") - 1
 
-                            txtOriginal.SelColor = CInt(DefInstance.ClrSyntaxAttribute)
+                            txtOriginal.SelColor = DefInstance.ClrSyntaxAttribute
                             txtOriginal.SelBold = False
                         End If
 
@@ -222,7 +222,7 @@ Friend Class frmMain
                             ' next InStr for "=" from 11 finds none and exits.
                             txtOriginal.SelStart = dwgTagStart + dquoteStartSelect
                             txtOriginal.SelLength = dquoteEndSelect - dquoteStartSelect
-                            txtOriginal.SelColor = CInt(DefInstance.ClrSyntaxValue)
+                            txtOriginal.SelColor = DefInstance.ClrSyntaxValue
                             If dqstartSelect = Len(dwgCheck) - 1 Then
                                 dqstartSelect = Len(dwgCheck)
                             Else
@@ -243,7 +243,7 @@ Friend Class frmMain
                             Else
                                 txtOriginal.SelLength = dwgTagEnd - dwgTagStart
                             End If
-                            txtOriginal.SelColor = CInt(DefInstance.ClrSyntaxComment)
+                            txtOriginal.SelColor = DefInstance.ClrSyntaxComment
                             txtOriginal.SelBold = False
                         End If
             End While
@@ -254,14 +254,14 @@ Friend Class frmMain
         ' Runs whatever ClrSyntaxHTML says. Each "<%" is paired with the next "%>", and both
         ' delimiters are included: "<%x%>" gives SelStart 0 and length 4 - 1 + 2 = 5. The
         ' following search starts at that "%>". The loop ends once either marker is missing.
-        While CBool(1)
+        While True
             dwgTagEnd = InStr(dCodeStart, txtOriginal.Text, "<%")
             dCodeStart = InStr(dwgTagEnd, txtOriginal.Text, "%>")
             If dwgTagEnd <> 0 And dCodeStart <> 0 Then
                 If dCodeStart > dwgTagEnd Then
                     txtOriginal.SelStart = dwgTagEnd - 1
                     txtOriginal.SelLength = dCodeStart - dwgTagEnd + 2
-                    txtOriginal.SelColor = CInt(DefInstance.ClrSyntaxAsp)
+                    txtOriginal.SelColor = DefInstance.ClrSyntaxAsp
                     txtOriginal.SelBold = False
                 End If
             End If
