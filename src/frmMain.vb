@@ -104,17 +104,14 @@ Friend Class frmMain
     ''' </summary>
     Private Sub ColourSyntax()
         On Error Resume Next
-        Dim StripStart As Object
         Dim dwgStartPosRecording As Integer
-        Dim StripStartN As Object
         Dim dwgConstStartpos As Integer
         Dim dwgCheck As String
-        Dim Redraw As Boolean
+        Dim FirstPass As Boolean
 
-        StripStart = False
         ' True only lets the first iteration run while the scan position is still 0. After that, a
         ' position of 0 (no further ">" found) ends the loop.
-        Redraw = True
+        FirstPass = True
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.AppStarting
         apiLockWindowUpdate(txtOriginal.Hwnd)
         txtOriginal.HideSelection = True
@@ -145,10 +142,9 @@ Friend Class frmMain
 
         If Len(txtOriginal.Text) < 64000 And ClrSyntaxHTML = True Then
             While dwgConstStartpos < Len(txtOriginal.Text)
-                If dwgConstStartpos = 0 And Redraw = False Then Exit While
-                        Redraw = False
+                If dwgConstStartpos = 0 And FirstPass = False Then Exit While
+                        FirstPass = False
                         Application.DoEvents()
-                        If StripStart = True Then Exit While
                         Dim dwgTagStart As Integer
                         ' dwgTagStart is the zero-based index of the next "<" (InStr result minus
                         ' 1), so it is -1 when none is left. dwgTagEnd is the one-based position
@@ -271,7 +267,6 @@ Friend Class frmMain
         'Restore Original cursor position
 
         If Len(txtOriginal.Text) < 64000 Then
-            StripStartN = False
             txtOriginal.SelStart = 0
             txtOriginal.SelLength = 1
             ' The first character is forced back to WindowText unless it opens a tag.
@@ -294,7 +289,6 @@ Friend Class frmMain
                 .SelStart = dwgTemp_SelStart
                 .SelLength = dwgTemp_SelLength
             End With
-            StripStartN = False
         End If
         ' Must run only after the last selection move, so the user sees one repaint and
         ' txtOriginal_SelChange1 starts reacting to real selection changes again.
