@@ -306,8 +306,8 @@ Friend Class frmMain
 	''' matches are left unsaved. Every call adds one row to lstReport.
 	''' </summary>
 	Public Sub ChangeFile(ByRef RequestingFile As String)
-        Dim dwgNewTextPos As Integer
         Dim dwgLastDoubleClearPos As Integer
+        Dim dwgNewTextPos As Integer
         Dim NewTextContaining As String
         Dim DuplicateData As Boolean
 
@@ -316,26 +316,26 @@ Friend Class frmMain
 		
 		' The search is case-sensitive, because no Option Compare is set and the default is
 		' Binary.
-		dwgLastDoubleClearPos = InStr(1, NewTextContaining, txtOriginal.SelText)
-		If dwgLastDoubleClearPos <= 0 Then
+		dwgNewTextPos = InStr(1, NewTextContaining, txtOriginal.SelText)
+		If dwgNewTextPos <= 0 Then
 			'Nothing to replace in this file
-		ElseIf InStr(dwgLastDoubleClearPos + 1, NewTextContaining, txtOriginal.SelText) >= 1 Then
+		ElseIf InStr(dwgNewTextPos + 1, NewTextContaining, txtOriginal.SelText) >= 1 Then
 			DuplicateData = True
 		Else
 			' The file becomes the text before the match, then txtNew, then the text after it. For
 			' "abcXYZdef" with selection "XYZ" found at 4, this is Mid(1, 3) = "abc", then the new
 			' text, then Mid(3 + 4 = 7) = "def".
-			NewTextContaining = Mid$(NewTextContaining, 1, dwgLastDoubleClearPos - 1) & txtNew.Text & Mid$(NewTextContaining, Len(txtOriginal.SelText) + dwgLastDoubleClearPos)
+			NewTextContaining = Mid$(NewTextContaining, 1, dwgNewTextPos - 1) & txtNew.Text & Mid$(NewTextContaining, Len(txtOriginal.SelText) + dwgNewTextPos)
             ' With RemExcess on, which is the default "1", trailing CRLF pairs are removed one at
             ' a time. For "abc" followed by two CRLFs (length 7), the pair at 6 goes, then the
             ' pair at 4, and the loop stops at "abc" because InStrRev returns 0.
             If GetSetting("ChangeSite2", "Settings", "RemExcess", "1") = "1" Then
-                dwgNewTextPos = Len(NewTextContaining)
+                dwgLastDoubleClearPos = Len(NewTextContaining)
                 While 1
-                    dwgNewTextPos = InStrRev(NewTextContaining, vbCrLf, dwgNewTextPos)
-                    If dwgNewTextPos = Len(NewTextContaining) - 1 Then
-                        NewTextContaining = Mid$(NewTextContaining, 1, dwgNewTextPos - 1)
-                        dwgNewTextPos = Len(NewTextContaining)
+                    dwgLastDoubleClearPos = InStrRev(NewTextContaining, vbCrLf, dwgLastDoubleClearPos)
+                    If dwgLastDoubleClearPos = Len(NewTextContaining) - 1 Then
+                        NewTextContaining = Mid$(NewTextContaining, 1, dwgLastDoubleClearPos - 1)
+                        dwgLastDoubleClearPos = Len(NewTextContaining)
                     Else
                         Exit While
                     End If
@@ -347,14 +347,14 @@ Friend Class frmMain
 		End If
 		
 		
-		Dim dwgCopyItem As Object
+		Dim dwgReportItem As Object
         ' The row text is RequestingFile as it stands after OpenFileLogic has had it ByRef.
-        dwgCopyItem = lstReport.ListItems.Add(, RequestingFile, RequestingFile)
+        dwgReportItem = lstReport.ListItems.Add(, RequestingFile, RequestingFile)
 		
 		' SubItems(1) holds the outcome and SubItems(2) the reason. The duplicate test runs last
 		' and overrides the "Yes" that the found position would otherwise give.
-		With dwgCopyItem
-			If dwgLastDoubleClearPos >= 1 Then
+		With dwgReportItem
+			If dwgNewTextPos >= 1 Then
 				.SubItems(1) = "Yes"
 				.SmallIcon = 1
 			Else
