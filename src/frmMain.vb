@@ -377,13 +377,13 @@ Friend Class frmMain
 	''' returned.
 	''' </summary>
 	Public Function ReturnPathFromFile(ByRef RequestedFileName As String) As String
-        Dim dwgTempReturnPointThingy As Short
+        Dim dwgPathLength As Short
 		'returns the path of a particular file
 		Dim dwgFileNameWithoutPath As String
 		
         dwgFileNameWithoutPath = StripFileNamePath(RequestedFileName)
-        dwgTempReturnPointThingy = CShort(InStrRev(RequestedFileName, dwgFileNameWithoutPath) - 1)
-		ReturnPathFromFile = Mid$(RequestedFileName, 1, dwgTempReturnPointThingy)
+        dwgPathLength = InStrRev(RequestedFileName, dwgFileNameWithoutPath) - 1
+		ReturnPathFromFile = Mid$(RequestedFileName, 1, dwgPathLength)
     End Function
 
     ''' <summary>
