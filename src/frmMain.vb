@@ -547,7 +547,7 @@ Friend Class frmMain
             ColourSyntax()
 
         ElseIf CurWizardPanel = 5 Then 'Graphic Sites: Begin Changes
-            Dim dwgte As Integer
+            Dim dwgLoop5 As Integer
             'Show up the progress box and go for it...
             Windows.Forms.Cursor.Current = Windows.Forms.Cursors.AppStarting
             lstReport.ListItems.Clear()
@@ -555,11 +555,11 @@ Friend Class frmMain
             prgCompleted.Max = lstReference.Items.Count
             ' Every listed file is changed, including the reference file itself. The progress
             ' maximum equals the file count, so the bar is full after the last ChangeFile.
-            For dwgte = 0 To lstReference.Items.Count - 1
-                lblCompleting.Text = "Changing file " & CStr(dwgte + 1) & " of " & CStr(lstReference.Items.Count) & " (" & Support.GetItemString(lstReference, dwgte) & ")"
-                ChangeFile(Support.GetItemString(lstReference, dwgte))
-                prgCompleted.Value = dwgte + 1
-            Next dwgte
+            For dwgLoop5 = 0 To lstReference.Items.Count - 1
+                lblCompleting.Text = "Changing file " & CStr(dwgLoop5 + 1) & " of " & CStr(lstReference.Items.Count) & " (" & Support.GetItemString(lstReference, dwgLoop5) & ")"
+                ChangeFile(Support.GetItemString(lstReference, dwgLoop5))
+                prgCompleted.Value = dwgLoop5 + 1
+            Next dwgLoop5
             lblCompleting.Text = "File modification complete."
             lblInformation.Visible = False
             Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
