@@ -574,7 +574,6 @@ Friend Class frmMain
     End Sub
 
     Private Sub cmdOptions_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOptions.Click
-        Dim dwgOptions As New frmOptions
         ' Shown modally, with the default instance as owner.
         Support.ShowForm(frmOptions.DefInstance, FormShowConstants.Modal, DefInstance)  'Show the options form
     End Sub
@@ -630,7 +629,6 @@ ErrorHandler:
     End Sub
 
     Private Sub frmMain_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim dwgColourURL As Object
         Dim RegLoc As String
         Dim strFile As String
 
@@ -681,7 +679,6 @@ ErrorHandler:
         ClrSyntaxValue = CInt(GetSetting("ChangeSite2", "Settings", "ColourCodeValue", ""))
         ClrSyntaxAsp = CInt(GetSetting("ChangeSite2", "Settings", "ColourASPCode", ""))
         ClrSyntaxComment = CInt(GetSetting("ChangeSite2", "Settings", "ColourCodeComment", ""))
-        dwgColourURL = GetSetting("ChangeSite2", "Settings", "ColourCodeURL", "")
         ' FirstHelp is saved as "true" before the help opens, so the index topic appears only on
         ' the first run.
         If LCase(GetSetting("ChangeSite2", "Settings", "FirstHelp", "false")) = "false" Then
