@@ -128,7 +128,6 @@ ErrOccurred:
 
 		' Variables
 		Dim TFO As Object
-		Dim ReturnedFileReference As Object
 		Dim WriteToFile As Object
 
 		' Initialize File System object
@@ -153,7 +152,6 @@ ErrOccurred:
 
 		' Activate the general file error procedure.
 		GeneralFileError(Err.Number)
-		If Not ReturnedFileReference Is Nothing Then ReturnedFileReference.Enabled = True
 	End Sub
 
 	''' <summary>
