@@ -164,8 +164,6 @@ Module modErrors
 		' Handle all other high-level errors here.
 
 		Dim ErrorMessage As String
-		Dim LineFeeds As String
-		LineFeeds = vbNewLine
 
 		Select Case ErrNumber
 			Case 7
