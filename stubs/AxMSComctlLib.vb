@@ -97,7 +97,7 @@ Namespace AxMSComctlLib
     End Class
 
     ''' <summary>
-    ''' Holds no pictures: the art is missing. Like the image list, it is not seen at run time.
+    ''' Holds no pictures: the art is missing. It is not seen at run time.
     ''' </summary>
     Public Class AxImageList
         Inherits Control
